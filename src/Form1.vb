@@ -192,9 +192,9 @@ Partial Public Class Form1
                     btnSplview.Enabled = True
                     sourceFilePath = .FileName
                     txtFileName.Text = sourceFilePath
-                    ' Takes the text after the last backslash as the name and removes it to get
+                    ' Takes the text after the last backslash (or the system's own separator) as the name and removes it to get
                     ' the folder. For example, "C:\docs\a.pdf" gives "a.pdf" and "C:\docs\".
-                    Dim sfArray() As String = sourceFilePath.Split("\"c)
+                    Dim sfArray() As String = sourceFilePath.Split("\"c, System.IO.Path.DirectorySeparatorChar)
                     sourceFileName = sfArray(sfArray.GetUpperBound(0))
                     InitDestDerectory = sourceFilePath.Replace(sourceFileName, "")
 

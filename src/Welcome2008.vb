@@ -16,9 +16,6 @@ Public Class Welcome2008
     Dim sClose As Boolean = False
     Dim i As Integer
     Dim exc As Exception
-    <Runtime.InteropServices.DllImport("wininet.dll")> _
-    Private Shared Function InternetGetConnectedState(ByRef Description As Integer, ByVal ReservedValue As Integer) As Boolean
-    End Function
 
     Public Sub New()
         MyBase.New()
@@ -115,10 +112,9 @@ Public Class Welcome2008
         Return False
     End Function
     Shared Function IsConnectedToInternet() As Boolean
-        Dim Desc As Integer
-        ' This only reports whether Windows sees a connection, not whether a server can be
+        ' This only reports whether a network connection is up, not whether a server can be
         ' reached.
-        Return InternetGetConnectedState(Desc, 0)
+        Return System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()
     End Function
     Private Function DecodeTrialKeyAndRegisterIntoMachine(ByVal sKeyDecoded As String)
         Dim tminus As Integer
@@ -159,6 +155,7 @@ Public Class Welcome2008
         End Try
     End Function
     Private Function ReadTrialParametersFromSystem(ByVal iproductId As Integer) As String
+        Return objLicenseDNADLL.ReturnExpiryDate(iproductId.ToString)
     End Function
     Private Sub btnbuy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnbuy.Click
         System.Diagnostics.Process.Start(productWebsite)
@@ -248,7 +245,7 @@ Public Class Welcome2008
             sFilePath2 = ApplicationPath() + "\"
             sFilePath = sFilePath2
             ' A missing image throws here, and the catch skips every check below.
-            ProductLogo.Image = Image.FromFile(sFilePath & "pdfsplitter.gif")
+            ProductLogo.Image = Image.FromFile(System.IO.Path.Combine(ApplicationPath(), "pdfsplitter.gif"))
             lblProductname.Text = sproductname
             lblcopyright.Text = copyright
             ' An activated product closes at once, without showing any trial state.
@@ -304,8 +301,8 @@ Public Class Welcome2008
         End Try
     End Function
     Private Sub btnclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclose.Click
-        Me.Close()
         PdfCommon.endProduct = False
+        Me.Close()
     End Sub
     Private Sub Welcome2008_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         If OKToClose = False Then

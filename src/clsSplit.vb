@@ -197,8 +197,8 @@ Public Class clsSplit
                 filePath = Replace(PDFDestinationPath & "\" & DestPDFFileName & "_" & splitNo & ".pdf", "\\", "\")
                 ' The PdfCommon arrays are zero-based while the file numbers start at 1, hence the
                 ' splitNo - 1 index.
-                PdfCommon.splitNFileNames(splitNo - 1) = DestPDFFileName & "_" & splitNo & ".pdf"
-                PdfCommon.splitNFilePath(splitNo - 1) = filePath
+                PdfCommon.splitFileNames(splitNo - 1) = DestPDFFileName & "_" & splitNo & ".pdf"
+                PdfCommon.splitFilePath(splitNo - 1) = filePath
                 theFinalDoc.Save(filePath)
                 ' Clearing after each save starts the next group empty.
                 theFinalDoc.Clear()
@@ -208,8 +208,8 @@ Public Class clsSplit
         'for put the rest of pages if its there is pages left
         If pageNo <> 0 Then
             filePath = Replace(PDFDestinationPath & "\" & DestPDFFileName & "_" & splitNo + 1 & ".pdf", "\\", "\")
-            PdfCommon.splitNFileNames(splitNo) = DestPDFFileName & "_" & splitNo + 1 & ".pdf"
-            PdfCommon.splitNFilePath(splitNo) = filePath
+            PdfCommon.splitFileNames(splitNo) = DestPDFFileName & "_" & splitNo + 1 & ".pdf"
+            PdfCommon.splitFilePath(splitNo) = filePath
             theFinalDoc.Save(filePath)
         End If
         theFinalDoc.Clear()

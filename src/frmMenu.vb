@@ -76,6 +76,7 @@ Public Class frmMenu
     Private Sub frmMenu_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim form As Welcome2008 = New Welcome2008()
         form.ShowDialog()
+        m_bEval = Not New LicenseKeyManagement().CheckIfProductIsInActivatedMode(System.Configuration.ConfigurationSettings.AppSettings("productId"))
         If PdfCommon.endProduct = True Then
             Me.Close()
             Exit Sub
