@@ -89,7 +89,9 @@ Namespace WebSupergoo.ABCpdf4
             Next
         End Sub
 
+        ''' <summary>Saves the document; PDFsharp writes no file without pages, so an empty one gets a blank page.</summary>
         Public Sub Save(path As String)
+            If document.PageCount = 0 Then AddPage()
             document.Save(path)
         End Sub
 
