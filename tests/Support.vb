@@ -10,7 +10,8 @@ Imports PdfSharp.Pdf.IO
 Friend Module Ui
     ''' <summary>
     ''' Runs action; every message box it opens is read and closed, and each other modal window is
-    ''' handed, in order, to the next of answers. Returns the texts of the message boxes.
+    ''' handed, in order, to the next of answers, or closed when none is left. Returns the texts of
+    ''' the message boxes.
     ''' </summary>
     Function Run(action As Action, ParamArray answers As Action(Of Form)()) As List(Of String)
         Dim texts As New List(Of String), handled As New HashSet(Of Form), nextAnswer = 0
@@ -21,10 +22,12 @@ Friend Module Ui
                         If shown.GetType().Name = "MessageBoxForm" Then
                             texts.Add(CStr(shown.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(shown)))
                             shown.Close()
-                        Else
+                        ElseIf nextAnswer < answers.Length Then
                             nextAnswer += 1
                             Dim answer = answers(nextAnswer - 1)
                             shown.BeginInvoke(Sub() answer(shown))
+                        Else
+                            shown.Close()
                         End If
                     Next
                 End Sub
