@@ -60,7 +60,7 @@ Namespace WebSupergoo.ABCpdf4
             source = File.ReadAllBytes(path)
             document = PdfReader.Open(New MemoryStream(source), PdfDocumentOpenMode.Import)
             Dim box = document.Pages(0).MediaBox
-            MediaBox.String = String.Join(" ", New Double() {box.X1, box.Y1, box.X2, box.Y2}.Select(Function(v) v.ToString(CultureInfo.InvariantCulture)))
+            MediaBox.Left = box.X1 : MediaBox.Bottom = box.Y1 : MediaBox.Right = box.X2 : MediaBox.Top = box.Y2
             Rect.String = MediaBox.String
             Page = 1
         End Sub

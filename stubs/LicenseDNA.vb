@@ -9,23 +9,28 @@ Namespace LicenseDNA
 
     Public Class LicenseKeyManagement
 
-        Private Shared Function ProductKey(productId As Object) As RegistryKey
-            Return Registry.CurrentUser.CreateSubKey("Software\LicenseDNA\" & CStr(productId))
+        Private Shared Sub Store(productId As Object, name As String, value As String)
+            Using key = Registry.CurrentUser.CreateSubKey("Software\LicenseDNA\" & CStr(productId))
+                key.SetValue(name, value)
+            End Using
+        End Sub
+
+        ''' <summary>The stored value, or Nothing where none was stored.</summary>
+        Private Shared Function Stored(productId As Object, name As String) As String
+            Using key = Registry.CurrentUser.CreateSubKey("Software\LicenseDNA\" & CStr(productId))
+                Return CStr(key.GetValue(name))
+            End Using
         End Function
 
         Private Shared Sub StoreDate(productId As Object, name As String, value As Date)
-            Using key = ProductKey(productId)
-                key.SetValue(name, value.ToString("o", CultureInfo.InvariantCulture))
-            End Using
+            Store(productId, name, value.ToString("o", CultureInfo.InvariantCulture))
         End Sub
 
         ''' <summary>The stored date, or Nothing where none was stored.</summary>
         Private Shared Function StoredDate(productId As Object, name As String) As Date?
-            Using key = ProductKey(productId)
-                Dim value = key.GetValue(name)
-                If value Is Nothing Then Return Nothing
-                Return Date.Parse(CStr(value), CultureInfo.InvariantCulture, DateTimeStyles.RoundtripKind)
-            End Using
+            Dim value = Stored(productId, name)
+            If value Is Nothing Then Return Nothing
+            Return Date.Parse(value, CultureInfo.InvariantCulture, DateTimeStyles.RoundtripKind)
         End Function
 
         ''' <summary>No key material is held here, so no text decrypts to a key.</summary>
@@ -49,28 +54,20 @@ Namespace LicenseDNA
         End Function
 
         Public Sub RegisterUnlimitedVersion(activationKey As String, productId As String)
-            Using key = ProductKey(productId)
-                key.SetValue("Activated", activationKey)
-            End Using
+            Store(productId, "Activated", activationKey)
         End Sub
 
         Public Function CheckIfProductIsInActivatedMode(productId As String) As Boolean
-            Using key = ProductKey(productId)
-                Return key.GetValue("Activated") IsNot Nothing
-            End Using
+            Return Stored(productId, "Activated") IsNot Nothing
         End Function
 
         Public Sub RegisterTrialKeyInUserMachine(trialKey As String, productId As String)
-            Using key = ProductKey(productId)
-                key.SetValue("TrialKey", trialKey)
-            End Using
+            Store(productId, "TrialKey", trialKey)
             StoreDate(productId, "TrialRegistered", Date.Now)
         End Sub
 
         Public Function CheckIfTrialKeyWasRegistered(productId As String) As Boolean
-            Using key = ProductKey(productId)
-                Return key.GetValue("TrialKey") IsNot Nothing
-            End Using
+            Return Stored(productId, "TrialKey") IsNot Nothing
         End Function
 
         Public Sub StoreExpirationDateForTrialVersion(expiry As Date, productId As String)
