@@ -192,8 +192,9 @@ Partial Public Class Form1
                     btnSplview.Enabled = True
                     sourceFilePath = .FileName
                     txtFileName.Text = sourceFilePath
-                    ' Takes the text after the last backslash (or the system's own separator) as the name and removes it to get
-                    ' the folder. For example, "C:\docs\a.pdf" gives "a.pdf" and "C:\docs\".
+                    ' Takes the text after the last backslash (or the system's own separator) as the
+                    ' name and removes it to get the folder. For example, "C:\docs\a.pdf" gives "a.pdf"
+                    ' and "C:\docs\".
                     Dim sfArray() As String = sourceFilePath.Split("\"c, System.IO.Path.DirectorySeparatorChar)
                     sourceFileName = sfArray(sfArray.GetUpperBound(0))
                     InitDestDerectory = sourceFilePath.Replace(sourceFileName, "")
