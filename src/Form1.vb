@@ -45,8 +45,8 @@ Partial Public Class Form1
     Dim AddFileCounter As Integer = 0
     ''' <summary>
     ''' Appends each file at slot AddFileCounter, so AddFileCounter must equal the number of used
-    ''' slots. If a read fails, the empty Catch ends the loop, and files added before the failure
-    ''' stay in the list.
+    ''' slots. A file that cannot be read frees its slot again and is left out; the rest are still
+    ''' added.
     ''' </summary>
     Private Sub loadList(ByVal fileNames() As String)
         Dim i As Integer
@@ -61,7 +61,12 @@ Partial Public Class Form1
             For i = fileNames.Length - 1 To 0 Step -1
 
                 PdfCommon.filename(AddFileCounter) = fileNames(i)
-                PDFDoc.Read(PdfCommon.filename(AddFileCounter))
+                Try
+                    PDFDoc.Read(PdfCommon.filename(AddFileCounter))
+                Catch ex As Exception
+                    PdfCommon.filename(AddFileCounter) = ""
+                    Continue For
+                End Try
                 PdfCommon.pageFrom(AddFileCounter) = CInt(1)
                 PdfCommon.totalPages(AddFileCounter) = CInt(PDFDoc.PageCount)
                 PdfCommon.pageTo(AddFileCounter) = CInt(PdfCommon.totalPages(AddFileCounter))
@@ -152,9 +157,9 @@ Partial Public Class Form1
                     filename = SFD.FileName
                     splitter.Merge(PdfCommon.filename, PdfCommon.pageFrom, PdfCommon.pageTo, filename)
                     btnCancel2.Enabled = True
+                    showPreviewMerge(filename)
                 End If
             End With
-            showPreviewMerge(filename)
         Else
             MsgBox("Cannot Merge " & AddFileCounter & " file")
         End If
@@ -201,13 +206,13 @@ Partial Public Class Form1
 
                     pdfDoc.Read(sourceFilePath)
                     totalPage = pdfDoc.PageCount
+                    pdfDoc.Clear()
                     pdfDoc = Nothing
 
                     ' More than one tab means result tabs from an earlier Split and View remain.
                     ' removePreFile also empties PdfCommon.splitFileNames.
                     If TabPDFPreview.TabCount > 1 Then
                         removePreFile()
-                        TabPDFPreview.TabPages.RemoveAt(0)
                         TabPDFPreview.TabPages.Item(0).Text = sourceFileName
                     Else
                         TabPDFPreview.TabPages.RemoveAt(0)
@@ -218,9 +223,11 @@ Partial Public Class Form1
                     txtDestination.Text = InitDestDerectory
                     splitAndView = False
                     chkusername.Checked = False
-                    ' A single-page file only shows the message. Otherwise Split and View stays
-                    ' enabled only when IsARInstalled is true.
+                    ' A single-page file disables both buttons and shows the message. Otherwise Split
+                    ' and View stays enabled only when IsARInstalled is true.
                     If totalPage = 1 Then
+                        btnSplit.Enabled = False
+                        btnSplview.Enabled = False
                         MsgBox(fileContailOnePageErr, , "Message")
 
                     Else
@@ -235,7 +242,10 @@ Partial Public Class Form1
 
             End With
         Catch ex As Exception
-
+            txtFileName.Text = ""
+            btnSplit.Enabled = False
+            btnSplview.Enabled = False
+            MsgBox(ex.Message, , "Message")
         End Try
     End Sub
 
@@ -565,10 +575,11 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Clears splitFileNames so the next Split and View adds only its own tabs.
+    ''' Clears splitFileNames so the next Split and View adds only its own tabs, and removes those
+    ''' result tabs, which all sit behind the source tab at index 0.
     ''' </summary>
     Private Sub removePreFile()
-        Dim preTabPage As Integer = 0
+        Dim preTabPage As Integer = 1
         Dim iCount As Integer
         For iCount = 0 To PdfCommon.splitFileNames.GetUpperBound(0)
             If PdfCommon.splitFileNames(iCount) <> "" Then
@@ -577,7 +588,6 @@ Partial Public Class Form1
                 Catch ex As Exception
                 End Try
                 PdfCommon.splitFileNames(iCount) = ""
-                preTabPage += 1
             End If
 
         Next

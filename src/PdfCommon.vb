@@ -37,7 +37,7 @@ Module PdfCommon
         End If
     End Function
     Public Function SaveTextToFile(ByVal strData As String, _
-       ByVal FullPath As String, Optional ByVal ErrInfo As String = "") As Boolean
+       ByVal FullPath As String, Optional ByRef ErrInfo As String = "") As Boolean
         Dim bAns As Boolean = False
         Dim objReader As System.IO.StreamWriter
         Try

@@ -62,6 +62,8 @@ Public Class clsSplit
         firstPageInt = pageNum
         If firstPage > pageNum Then
             MessageBox.Show("Page range greater than number of pages in the document")
+            theFinalDoc.Clear()
+            theDoc.Clear()
             Exit Sub
         End If
         ' The loop steps downward, so firstPage must be greater than or equal to lastPage or no
@@ -99,6 +101,8 @@ Public Class clsSplit
             End If
         Next
         theFinalDoc.Save(PDFDestinationFile)
+        theFinalDoc.Clear()
+        theDoc.Clear()
     End Sub
 #End Region
 
@@ -306,8 +310,9 @@ Public Class clsSplit
                     Exit Sub
                 End If
                 ' Only the start page is checked here. An end page past the document is cut short
-                ' by normalSplit without notice.
-                If pageSplitNo > theDoc.PageCount Then
+                ' by normalSplit without notice. Val reads a start that is not a number as 0, so the
+                ' split below fails inside its Try and reports pageNumError.
+                If Val(pageSplitNo) > theDoc.PageCount Then
                     MessageBox.Show("Page range greater than number of pages in the document")
                     Exit Sub
                 End If
@@ -325,7 +330,7 @@ Public Class clsSplit
                     ' is not a number, CInt throws and pageNumError is shown.
                     If IsNumeric(separatedPageNo) Then
                         ' A descending range like "9-3" is copied in reverse page order.
-                        If CDbl(separatedPageNo) < CDbl(pageSplitNo) Then
+                        If CDbl(separatedPageNo) < Val(pageSplitNo) Then
                             Try
                                 theFileName(pageNo) = "temp" & pageNo & ".pdf"
                                 reverseSplit(sourcePDFFile, theFileName(pageNo), CInt(pageSplitNo), CInt(separatedPageNo))
@@ -388,9 +393,9 @@ Public Class clsSplit
 
                 'if first page greater than last page its a reverse split
                 If pagesFrom(i) > pagesTo(i) Then
-                    reverseSplit(filenames(i), theFileName(i), PdfCommon.pageFrom(i), pagesTo(i))
+                    reverseSplit(filenames(i), theFileName(i), pagesFrom(i), pagesTo(i))
                 Else
-                    normalSplit(filenames(i), theFileName(i), PdfCommon.pageFrom(i), pagesTo(i))
+                    normalSplit(filenames(i), theFileName(i), pagesFrom(i), pagesTo(i))
                 End If
 
             End If

@@ -55,9 +55,9 @@ Public Class frmSelectMargeOpt
     
     Private Sub rdoAllpage_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoAllpage.CheckedChanged
         If rdoAllpage.Checked = True Then
-            ' All Pages restores the range read on Load, not 1 to the total.
-            txtstart.Text = CStr(fpageFrom)
-            txtend.Text = CStr(fpageTo)
+            ' All Pages sets the range to 1 through the total.
+            txtstart.Text = "1"
+            txtend.Text = CStr(ftotalPage)
             txtstart.Enabled = False
             txtend.Enabled = False
         Else
@@ -86,6 +86,7 @@ Public Class frmSelectMargeOpt
     ''' </summary>
     Public Sub New()
         MyBase.New()
+        InitializeComponent()
     End Sub
 
     Private Sub lblTotpagecount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblTotpagecount.Click

@@ -18,14 +18,18 @@ Public Class PreviewTests
         Dim dir = Folder(), source = MakePdf(Path.Combine(dir, "source.pdf"), 10), form = SplitForm(source)
         form.Radioinside.Checked = True
         form.txtbasefile.Text = "part"
-        form.txtpage.Text = "4"
+        form.txtpage.Text = "5"
         Run(Sub() form.btnSplview.PerformClick())
-        Assert.Equal({"source.pdf", "part_1.pdf", "part_2.pdf", "part_3.pdf"}, form.TabPDFPreview.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text))
+        Assert.Equal({"source.pdf", "part_1.pdf", "part_2.pdf"}, form.TabPDFPreview.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text))
         Assert.EndsWith("part_1.pdf", form.pdfPreview.Text)
-        form.TabPDFPreview.SelectedIndex = 3
-        Assert.EndsWith("part_3.pdf", form.pdfPreview.Text)
+        form.TabPDFPreview.SelectedIndex = 2
+        Assert.EndsWith("part_2.pdf", form.pdfPreview.Text)
         form.TabPDFPreview.SelectedIndex = 0
         Assert.Equal(source, form.pdfPreview.Text)
+        Dim other = MakePdf(Path.Combine(dir, "other.pdf"), 3)
+        Run(Sub() form.btnBrowseFile.PerformClick(), ChooseFile(other))
+        Assert.Equal({"other.pdf"}, form.TabPDFPreview.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text))
+        Assert.Equal(other, form.pdfPreview.Text)
         form.Dispose()
     End Sub
 

@@ -39,9 +39,14 @@ Public Class SplitMergeTests
         form.Show()
         form.TabControl.SelectedTab = form.TabMerge
         form.btnCancel2.PerformClick()
-        For Each file In {MakePdf(Path.Combine(dir, "a.pdf"), 3, 1), MakePdf(Path.Combine(dir, "b.pdf"), 4, 11), MakePdf(Path.Combine(dir, "c.pdf"), 2, 21)}
-            Run(Sub() form.btnAddFiles.PerformClick(), ChooseFile(file))
-        Next
+        Dim a = MakePdf(Path.Combine(dir, "a.pdf"), 3, 1), b = MakePdf(Path.Combine(dir, "b.pdf"), 4, 11)
+        MakePdf(Path.Combine(dir, "c.pdf"), 2, 21)
+        File.WriteAllText(Path.Combine(dir, "bad.pdf"), "not a PDF")
+        ' One selection, added last name first: the unreadable file comes between the others.
+        Dim selection = String.Join(" ", {"c", "bad", "b", "a"}.Select(Function(n) """" & Path.Combine(dir, n & ".pdf") & """"))
+        Run(Sub() form.btnAddFiles.PerformClick(), ChooseFile(selection))
+        form.refreshList()
+        Assert.Equal(3, form.lstFiles.Items.Count)
         form.lstFiles.Items(1).Selected = True
         Run(Sub() form.btnEdit.PerformClick(),
             Sub(edit)
@@ -56,6 +61,8 @@ Public Class SplitMergeTests
         Assert.Equal("(2-3/4)", form.lstFiles.Items(2).Text)
         Run(Sub() form.btnMerge.PerformClick(), ChooseFile(merged))
         Assert.Equal({1, 2, 3, 21, 22, 12, 13}, PageNumbers(merged))
+        Run(Sub() Call New clsSplit().Merge({a, b}, {2, 4}, {3, 3}, merged))
+        Assert.Equal({2, 3, 14, 13}, PageNumbers(merged))
         form.Dispose()
     End Sub
 
@@ -70,6 +77,9 @@ Public Class SplitMergeTests
         Assert.Equal({"Input Error in page number", "File processing complete successfully."},
                      Run(Sub() splitter.splitAndMerge("4-x,5", source, dir, "text")))
         Assert.Equal({5}, PageNumbers(Path.Combine(dir, "text_0.pdf")))
+        Assert.Equal({"Input Error in page number", "File processing complete successfully."},
+                     Run(Sub() splitter.splitAndMerge("x-5,6", source, dir, "start")))
+        Assert.Equal({6}, PageNumbers(Path.Combine(dir, "start_0.pdf")))
         Assert.Empty(Run(Sub() splitter.splitAndMerge("6;", source, dir, "open")))
         Assert.Equal({6}, PageNumbers(Path.Combine(dir, "open_0.pdf")))
     End Sub
@@ -83,6 +93,9 @@ Public Class SplitMergeTests
         form.txtbasefile.Text = "report"
         form.txtpage.Text = "11"
         Assert.Equal({"Split By page bigger than Total pages"}, Run(Sub() form.btnSplit.PerformClick()))
+        File.WriteAllText(Path.Combine(dir, "bad.pdf"), "not a PDF")
+        Assert.Single(Run(Sub() form.btnBrowseFile.PerformClick(), ChooseFile(Path.Combine(dir, "bad.pdf"))))
+        Assert.False(form.btnSplit.Enabled)
         form.TabControl.SelectedTab = form.TabMerge
         form.btnCancel2.PerformClick()
         Run(Sub() form.btnAddFiles.PerformClick(), ChooseFile(source))
@@ -97,6 +110,23 @@ Public Class SplitMergeTests
                 options.btnCancel.PerformClick()
             End Sub)
         Assert.Equal({"Start page cannot bigger then total Pages"}, messages)
+        ' A range of 2-10 is saved, then All Pages is picked in a second edit.
+        For Each allPages In {False, True}
+            form.lstFiles.Items(0).Selected = True
+            Run(Sub() form.btnEdit.PerformClick(),
+                Sub(edit)
+                    Dim options = CType(edit, frmSelectMargeOpt)
+                    options.rdoPageRange.Checked = True
+                    options.txtstart.Text = "2"
+                    options.rdoAllpage.Checked = allPages
+                    options.btnOk.PerformClick()
+                End Sub)
+        Next
+        Assert.Equal("(1-10/10)", form.lstFiles.Items(0).Text)
+        Using options As New frmSelectMargeOpt
+            options.Show()
+            Assert.Equal("Total Pages :10", options.lblTotpagecount.Text)
+        End Using
         form.Dispose()
     End Sub
 End Class
