@@ -53,7 +53,7 @@ Partial Public Class Form1
         Dim PDFDoc As WebSupergoo.ABCpdf4.Doc
         Try
             PDFDoc = New WebSupergoo.ABCpdf4.Doc
-            Dim PgInd(45000) As String
+            Dim PgInd(PdfCommon.MAXID) As String
 
 
 
@@ -67,9 +67,9 @@ Partial Public Class Form1
                     PdfCommon.filename(AddFileCounter) = ""
                     Continue For
                 End Try
-                PdfCommon.pageFrom(AddFileCounter) = CInt(1)
-                PdfCommon.totalPages(AddFileCounter) = CInt(PDFDoc.PageCount)
-                PdfCommon.pageTo(AddFileCounter) = CInt(PdfCommon.totalPages(AddFileCounter))
+                PdfCommon.pageFrom(AddFileCounter) = 1
+                PdfCommon.totalPages(AddFileCounter) = PDFDoc.PageCount
+                PdfCommon.pageTo(AddFileCounter) = PdfCommon.totalPages(AddFileCounter)
 
                 ' The label reads "(from-to/total)". A new 12-page file shows "(1-12/12)" because
                 ' it starts with the full range.
@@ -98,7 +98,7 @@ Partial Public Class Form1
     Public Sub refreshList()
         Dim index As Integer = 0
         Dim i As Integer
-        Dim PgInd(45000) As String
+        Dim PgInd(PdfCommon.MAXID) As String
         lstFiles.Items.Clear()
         For i = 0 To PdfCommon.filename.GetUpperBound(0)
             If PdfCommon.filename(i) <> "" Then
@@ -360,28 +360,26 @@ Partial Public Class Form1
         End If
         Dim indexNext As Integer = lstFiles.SelectedItems(0).Index
         Dim indexCurrent As Integer = lstFiles.SelectedItems(0).Index
-        ' listing, startInd and endInd hold the other slot's pageFrom, pageTo and totalPages
-        ' during the swap.
-        Dim listing, startInd, endInd As Integer
-        Dim fileName As String
+        Dim otherPageFrom, otherPageTo, otherTotalPages As Integer
+        Dim otherFileName As String
         ' Index 0 has no slot above, so the top item does not move.
         If indexNext > 0 And lstFiles.SelectedItems(0).Index > 0 Then
 
             indexNext -= 1
-            listing = PdfCommon.pageFrom(indexNext)
-            startInd = PdfCommon.pageTo(indexNext)
-            endInd = PdfCommon.totalPages(indexNext)
-            fileName = PdfCommon.filename(indexNext)
+            otherPageFrom = PdfCommon.pageFrom(indexNext)
+            otherPageTo = PdfCommon.pageTo(indexNext)
+            otherTotalPages = PdfCommon.totalPages(indexNext)
+            otherFileName = PdfCommon.filename(indexNext)
 
             PdfCommon.pageFrom(indexNext) = PdfCommon.pageFrom(indexCurrent)
             PdfCommon.pageTo(indexNext) = PdfCommon.pageTo(indexCurrent)
             PdfCommon.totalPages(indexNext) = PdfCommon.totalPages(indexCurrent)
             PdfCommon.filename(indexNext) = PdfCommon.filename(indexCurrent)
 
-            PdfCommon.pageFrom(indexCurrent) = listing
-            PdfCommon.pageTo(indexCurrent) = startInd
-            PdfCommon.totalPages(indexCurrent) = endInd
-            PdfCommon.filename(indexCurrent) = fileName
+            PdfCommon.pageFrom(indexCurrent) = otherPageFrom
+            PdfCommon.pageTo(indexCurrent) = otherPageTo
+            PdfCommon.totalPages(indexCurrent) = otherTotalPages
+            PdfCommon.filename(indexCurrent) = otherFileName
 
             ' refreshList rebuilds the items and drops the selection, so it is reapplied at the
             ' moved entry's new index.
@@ -399,26 +397,26 @@ Partial Public Class Form1
         End If
         Dim indexNext As Integer = lstFiles.SelectedItems(0).Index
         Dim indexCurrent As Integer = lstFiles.SelectedItems(0).Index
-        Dim listing, startInd, endInd As Integer
-        Dim fileName As String
+        Dim otherPageFrom, otherPageTo, otherTotalPages As Integer
+        Dim otherFileName As String
         ' Stops at AddFileCounter - 1, so the last used slot never swaps with a free one.
         If indexNext < AddFileCounter - 1 And lstFiles.SelectedItems(0).Index >= 0 Then
 
             indexNext += 1
-            listing = PdfCommon.pageFrom(indexNext)
-            startInd = PdfCommon.pageTo(indexNext)
-            endInd = PdfCommon.totalPages(indexNext)
-            fileName = PdfCommon.filename(indexNext)
+            otherPageFrom = PdfCommon.pageFrom(indexNext)
+            otherPageTo = PdfCommon.pageTo(indexNext)
+            otherTotalPages = PdfCommon.totalPages(indexNext)
+            otherFileName = PdfCommon.filename(indexNext)
 
             PdfCommon.pageFrom(indexNext) = PdfCommon.pageFrom(indexCurrent)
             PdfCommon.pageTo(indexNext) = PdfCommon.pageTo(indexCurrent)
             PdfCommon.totalPages(indexNext) = PdfCommon.totalPages(indexCurrent)
             PdfCommon.filename(indexNext) = PdfCommon.filename(indexCurrent)
 
-            PdfCommon.pageFrom(indexCurrent) = listing
-            PdfCommon.pageTo(indexCurrent) = startInd
-            PdfCommon.totalPages(indexCurrent) = endInd
-            PdfCommon.filename(indexCurrent) = fileName
+            PdfCommon.pageFrom(indexCurrent) = otherPageFrom
+            PdfCommon.pageTo(indexCurrent) = otherPageTo
+            PdfCommon.totalPages(indexCurrent) = otherTotalPages
+            PdfCommon.filename(indexCurrent) = otherFileName
             refreshList()
             lstFiles.Items(indexNext).Selected = True
             lstFiles.Items.Item(indexNext).EnsureVisible()
@@ -667,16 +665,16 @@ Partial Public Class Form1
         chkusername.Checked = False
     End Sub
     ''' <summary>
-    ''' Resets slots 0 to 45000, so the PdfCommon arrays must hold at least 45001 entries.
-    ''' AddFileCounter then returns to zero so adding starts at slot 0.
+    ''' Resets every slot of the PdfCommon arrays, 0 to MAXID. AddFileCounter then returns to zero
+    ''' so adding starts at slot 0.
     ''' </summary>
     Private Sub btnCancel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel2.Click
         Dim indx As Integer
-        For indx = 0 To 45000
+        For indx = 0 To PdfCommon.MAXID
             PdfCommon.filename(indx) = ""
-            PdfCommon.totalPages(indx) = CInt(0)
-            PdfCommon.pageFrom(indx) = CInt(0)
-            PdfCommon.pageTo(indx) = CInt(0)
+            PdfCommon.totalPages(indx) = 0
+            PdfCommon.pageFrom(indx) = 0
+            PdfCommon.pageTo(indx) = 0
 
         Next
         lstFiles.Items.Clear()
