@@ -47,7 +47,6 @@ Public Class clsSplit
     Private Sub reverseSplit(ByVal PDFSourceFile As String, ByVal PDFDestinationFile As String, ByVal firstPage As Integer, ByVal lastPage As Integer)
         Dim j As Integer
         Dim pageNum As Integer
-        Dim firstPageInt As Integer
         Dim theFinalDoc As WebSupergoo.ABCpdf4.Doc
         Dim theDoc As WebSupergoo.ABCpdf4.Doc = New WebSupergoo.ABCpdf4.Doc
 
@@ -59,7 +58,6 @@ Public Class clsSplit
         theFinalDoc.Rect.String = theDoc.MediaBox.String
         ' The start page is the larger bound here, so it is the only one checked against the page
         ' count.
-        firstPageInt = pageNum
         If firstPage > pageNum Then
             MessageBox.Show("Page range greater than number of pages in the document")
             theFinalDoc.Clear()
@@ -134,7 +132,6 @@ Public Class clsSplit
 
 #Region "Single Page Split"
     Private Sub singlePageSplit(ByVal PDFSourceFile As String, ByVal PDFDestinationFile As String, ByVal PageNo As Integer)
-        Dim pageHeight As Long
         Dim i As Integer
         Dim pageNum As Integer
         Dim theFinalDoc As WebSupergoo.ABCpdf4.Doc
@@ -149,8 +146,6 @@ Public Class clsSplit
         theFinalDoc = New WebSupergoo.ABCpdf4.Doc
         theFinalDoc.MediaBox.String = theDoc.MediaBox.String
         theFinalDoc.Rect.String = theDoc.MediaBox.String
-        pageHeight = theDoc.MediaBox.Height
-        Dim pageWidth As Long = theDoc.MediaBox.Width
 
         ' Only the page equal to PageNo is copied. A PageNo below 1 matches nothing.
         For i = 1 To pageNum
@@ -232,12 +227,12 @@ Public Class clsSplit
     ''' temp copies may be passed in.
     ''' </summary>
     Private Sub mergeFiles(ByVal PDFSourceFiles As String(), ByVal PDFDestinationFile As String)
-        Dim a As Object
+        Dim fileSystem As Object
         Dim i As Integer
         Dim theFinalDoc As WebSupergoo.ABCpdf4.Doc
         Dim theDoc As WebSupergoo.ABCpdf4.Doc = New WebSupergoo.ABCpdf4.Doc
         theFinalDoc = New WebSupergoo.ABCpdf4.Doc
-        a = CreateObject("Scripting.FileSystemObject")
+        fileSystem = CreateObject("Scripting.FileSystemObject")
         Dim errorHandler As System.Exception
 
         'if there is a blanck page before start index skip of as we wana start at 0 instead of 1
@@ -264,9 +259,9 @@ Public Class clsSplit
         theDoc = Nothing
         For i = 0 To PDFSourceFiles.GetUpperBound(0)
             ' Force is True, so read-only temp files are deleted as well.
-            If a.FileExists(PDFSourceFiles(i)) Then a.DeleteFile(PDFSourceFiles(i), True)
+            If fileSystem.FileExists(PDFSourceFiles(i)) Then fileSystem.DeleteFile(PDFSourceFiles(i), True)
         Next
-        a = Nothing
+        fileSystem = Nothing
     End Sub
 
 #End Region
@@ -283,27 +278,27 @@ Public Class clsSplit
         theDoc.Read(sourcePDFFile)
 
         Dim theFilePath As String
-        Dim theFileName() As String, f As String()
+        Dim theFileName() As String, rangeBounds As String()
 
         ' Ranges are written as "1-3,5;7-9odd": ";" starts a new output file, "," separates
         ' entries within one file, and "-" joins the start and end of a range.
         singlePageFileSeparator = txtPageFileSeparator.Split(fileSeparator)
         For theFile = 0 To singlePageFileSeparator.GetUpperBound(0)
             ' A fresh array is made for each output file, so temp names restart at temp0.pdf. Each
-            ' comma entry uses the slot of its own index, and more than 45001 entries in one file
-            ' would overflow it.
-            theFileName = New String(45000) {}
+            ' comma entry uses the slot of its own index, and more than MAXID + 1 entries in one
+            ' file would overflow it.
+            theFileName = New String(PdfCommon.MAXID) {}
             multiplePageFileSeparator = singlePageFileSeparator(theFile).Split(pageSeparator)
             For pageNo = 0 To multiplePageFileSeparator.GetUpperBound(0)
-                f = multiplePageFileSeparator(pageNo).Split(pageRangeIndecator)
-                If f.GetUpperBound(0) = 0 Then
-                    pageSplitNo = f(0)
+                rangeBounds = multiplePageFileSeparator(pageNo).Split(pageRangeIndecator)
+                If rangeBounds.GetUpperBound(0) = 0 Then
+                    pageSplitNo = rangeBounds(0)
                     separatedPageNo = pageSplitNo
                 Else
-                    pageSplitNo = f(0)
-                    separatedPageNo = f(1)
+                    pageSplitNo = rangeBounds(0)
+                    separatedPageNo = rangeBounds(1)
                 End If
-                f = Nothing
+                rangeBounds = Nothing
                 ' An empty entry, such as one left by a trailing "," or ";", ends the whole run.
                 ' Files merged before it stay saved, and no completion message is shown.
                 If pageSplitNo = "" Then
@@ -383,7 +378,7 @@ Public Class clsSplit
 
     Public Sub Merge(ByVal filenames() As String, ByVal pagesFrom() As Integer, ByVal pagesTo() As Integer, ByVal destPDFFileName As String)
         Dim i As Integer
-        Dim theFileName(45000) As String
+        Dim theFileName(PdfCommon.MAXID) As String
         For i = 0 To filenames.GetUpperBound(0)
             ' Empty names are skipped but keep their index. The temp array is sparse, and
             ' mergeFiles passes over the gaps.
